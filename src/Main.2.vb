@@ -30,17 +30,19 @@ Partial Public Class Main
     Friend WithEvents LanguageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Office2010BlueToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
-    Private DLGS() As String
+    Private DLGS(15) As String
 
-    Private Back_Strs() As String
+    Private Back_Strs(6) As String
 
-    Private Res_Strs() As String
+    Private Res_Strs(4) As String
+
+    Private Days(7) As String
 
     Dim notallowrestore As Boolean
 
     Public _Language_ As String
 
-    Dim xmlDoc As XmlDocument
+    Dim xmlDoc As New XmlDocument
 
 #Region " Constants "
 
@@ -173,7 +175,7 @@ Partial Public Class Main
 
 #Region " Load main "
 
-    Private Sub Main_Load()
+    Private Sub Main_Load() Handles Me.Load
 
         Diagnostics.Process.GetCurrentProcess.PriorityBoostEnabled = True
         Dim procname As String = Diagnostics.Process.GetCurrentProcess.ProcessName
