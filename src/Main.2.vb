@@ -215,6 +215,7 @@ Partial Public Class Main
         Application.DoEvents()
 
         RegistryHives = RegistryHive.GetRegistryHives()
+        CleanBackupFiles()
 
         LoadLV()
 
@@ -309,7 +310,7 @@ Partial Public Class Main
 
 #Region " Backup form "
 
-    Private Sub BackupButton_Click()
+    Private Sub BackupButton_Click() Handles BackupButton.Click
         BackupPanel.Visible = True
         WorkingPanel.Visible = False
         SchedulePanel.Visible = False
@@ -324,7 +325,7 @@ Partial Public Class Main
 
 #Region " Restore form "
 
-    Private Sub RestoreButton_Click()
+    Private Sub RestoreButton_Click() Handles RestoreButton.Click
         BackupPanel.Visible = False
         WorkingPanel.Visible = False
         SchedulePanel.Visible = False
@@ -350,7 +351,7 @@ Partial Public Class Main
 
 #Region " Schedule form "
 
-    Private Sub ScheduleButton_Click()
+    Private Sub ScheduleButton_Click() Handles ScheduleButton.Click
         BackupPanel.Visible = False
         WorkingPanel.Visible = False
         SchedulePanel.Visible = True
@@ -412,7 +413,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub LanToolStripMenuItem_Click(ByVal sender As System.Windows.Forms.ToolStripMenuItem, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs)
+    Private Sub LanToolStripMenuItem_Click(ByVal sender As System.Windows.Forms.ToolStripMenuItem, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles LanguageToolStripMenuItem.DropDownItemClicked
         ' The clicked text is both stored and passed to Load_Translation, so it must equal the
         ' language file name.
         _Language_ = e.ClickedItem.Text
@@ -426,7 +427,7 @@ Partial Public Class Main
         Shell(Application.StartupPath & "\MzUltimateToolsUpdater.exe -" & Application.ProductName & " -" & Application.ProductVersion & " -" & _Language_, vbHide, True)
     End Sub
 
-    Private Sub Change_Theme(ByVal sender As System.Windows.Forms.ToolStripMenuItem, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs)
+    Private Sub Change_Theme(ByVal sender As System.Windows.Forms.ToolStripMenuItem, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles ThemeToolStripMenuItem.DropDownItemClicked
         ' The clicked item's text is stored as is. It must equal one of the strings in Load_Theme
         ' exactly, or the theme falls back to Office 2010 - Blue.
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Gartalin Ultimate Tools", "MzRegistryBackup_Theme", e.ClickedItem.Text)

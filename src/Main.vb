@@ -29,7 +29,7 @@ Partial Public Class Main
         Dim currentProcessToken As ProcessToken = ProcessToken.GetFromCurrentProcess()
         currentProcessToken.Enable(privilege)
     End Sub
-    Private Sub CleanTempFiles()
+    Private Sub CleanTempFiles() Handles Me.FormClosed
         For Each reghv In RegistryHives
             Try
                 ' Errors are swallowed per hive so one locked file does not stop the rest from
@@ -149,17 +149,17 @@ Partial Public Class Main
     ''' <summary>
     ''' "All hives" checks every row and disables the list so the selection cannot change.
     ''' </summary>
-    Private Sub KryptonRadioButton1_CheckedChanged()
+    Private Sub KryptonRadioButton1_CheckedChanged() Handles KryptonRadioButton1.CheckedChanged
         Dim builditem As ListViewItem
         For Each builditem In LV.Items
             builditem.Checked = True
         Next
         LV.Enabled = False
     End Sub
-    Private Sub KryptonRadioButton2_CheckedChanged()
+    Private Sub KryptonRadioButton2_CheckedChanged() Handles KryptonRadioButton2.CheckedChanged
         LV.Enabled = True
     End Sub
-    Private Sub Build_Click()
+    Private Sub Build_Click() Handles KryptonButton4.Click
         If Not My.Computer.FileSystem.DirectoryExists(Application.StartupPath & "\" & "Backups") Then
             My.Computer.FileSystem.CreateDirectory(Application.StartupPath & "\" & "Backups")
         End If
@@ -186,13 +186,10 @@ Partial Public Class Main
         PB.Minimum = 0 : PB.Maximum = LV.CheckedItems.Count + 1 : PB.Value = 1
         BackupPanel.Visible = False : WorkingPanel.Visible = True
         TableLayoutPanel1.Enabled = False
-        ' Lets the working panel paint before the background work starts.
+        ' Lets the working panel paint before the work starts. It runs on this thread, which owns
+        ' the controls it updates; BuildingRegistry keeps them painting.
         Application.DoEvents()
-        Dim BGWK As New System.ComponentModel.BackgroundWorker()
-
-        AddHandler BGWK.DoWork, AddressOf StartBuild
-
-        BGWK.RunWorkerAsync()
+        StartBuild()
     End Sub
     Private Sub StartBuild()
         BuildingRegistry()
@@ -208,6 +205,8 @@ Partial Public Class Main
         KryptonMessageBox.Show(DLGS(5), "Gartalin Registry Backup", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
     Private Sub BuildingRegistry()
+        ' RegSaveKey refuses a file that exists, so an earlier backup's temp files go first.
+        CleanTempFiles()
         Dim litem As ListViewItem
         For Each litem In LV.CheckedItems
             ' LoadLV sets Tag only for hives that exist, so every checked row here carries a
@@ -235,14 +234,14 @@ Partial Public Class Main
             PB.Value += 1
         Next
     End Sub
-    Private Sub backloc_TextChanged()
+    Private Sub backloc_TextChanged() Handles backloc.Click
         If My.Computer.FileSystem.DirectoryExists(backloc.Text) Then FolderBrowserDialog2.SelectedPath = backloc.Text
         Dim Result As DialogResult = FolderBrowserDialog2.ShowDialog()
         If (Result = Windows.Forms.DialogResult.OK) Then
             backloc.Text = FolderBrowserDialog2.SelectedPath
         End If
     End Sub
-    Private Sub CreateSchedule_Click()
+    Private Sub CreateSchedule_Click() Handles KryptonButton2.Click
         Create_Schedule()
     End Sub
     Private Sub Create_Schedule()
@@ -285,11 +284,11 @@ Partial Public Class Main
     End Sub
 
 
-    Private Sub ExploreSchedules()
+    Private Sub ExploreSchedules() Handles KryptonButton3.Click
         Shell(Environment.SystemDirectory & "\control schedtasks", AppWinStyle.NormalFocus, False)
     End Sub
 
-    Private Sub Daily_Picked()
+    Private Sub Daily_Picked() Handles KryptonRadioButton3.CheckedChanged
         If KryptonRadioButton3.Checked Then
             KryptonDateTimePicker1.Enabled = False
             KryptonDateTimePicker2.Enabled = True
@@ -297,7 +296,7 @@ Partial Public Class Main
             weeklypick.Enabled = False
         End If
     End Sub
-    Private Sub RunOnce_picked()
+    Private Sub RunOnce_picked() Handles KryptonRadioButton6.CheckedChanged
         If KryptonRadioButton3.Checked = False Then
             KryptonDateTimePicker1.Enabled = True
             KryptonDateTimePicker2.Enabled = True
@@ -305,7 +304,7 @@ Partial Public Class Main
             weeklypick.Enabled = False
         End If
     End Sub
-    Private Sub Montly_Picked()
+    Private Sub Montly_Picked() Handles KryptonRadioButton5.CheckedChanged
         If KryptonRadioButton5.Checked Then
             KryptonDateTimePicker1.Enabled = False
             KryptonDateTimePicker2.Enabled = True
@@ -313,7 +312,7 @@ Partial Public Class Main
             weeklypick.Enabled = False
         End If
     End Sub
-    Private Sub Weekly_Picked()
+    Private Sub Weekly_Picked() Handles KryptonRadioButton4.CheckedChanged
         If KryptonRadioButton4.Checked Then
             KryptonDateTimePicker1.Enabled = False
             KryptonDateTimePicker2.Enabled = True
@@ -321,7 +320,7 @@ Partial Public Class Main
             weeklypick.Enabled = True
         End If
     End Sub
-    Private Sub ComputerStart_Picked()
+    Private Sub ComputerStart_Picked() Handles KryptonRadioButton7.CheckedChanged
         If KryptonRadioButton7.Checked Then
             KryptonDateTimePicker1.Enabled = False
             KryptonDateTimePicker2.Enabled = False
@@ -345,7 +344,7 @@ Partial Public Class Main
         ' Int floors the kilobytes, so 3000 bytes shows as 2.
         addlvi.SubItems.Add(Int(sizerb / 1024))
     End Sub
-    Private Sub Delete_Click()
+    Private Sub Delete_Click() Handles KryptonButton5.Click
         Try
             ' This removes the whole folder holding the backup, with everything in it. With no row
             ' selected, Item(0) throws and the Catch leaves everything unchanged.
@@ -356,19 +355,19 @@ Partial Public Class Main
 
         End Try
     End Sub
-    Private Sub Browse_Restore()
+    Private Sub Browse_Restore() Handles KryptonButton6.Click
         OpenFileDialog1.Title = DLGS(15)
         OpenFileDialog1.Filter = "Gartalin Registry Backup data (*.mzrb)|*.mzrb"
         OpenFileDialog1.ShowDialog()
     End Sub
-    Private Sub Search_OK()
+    Private Sub Search_OK() Handles OpenFileDialog1.FileOk
         ' Backups already listed are matched by their folder path column, so no duplicate row is
         ' added.
         For Each aLV In ListView1.Items
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Directory.FullName = aLV.SubItems.Item(2).Text Then
                 Dim Result As DialogResult = KryptonMessageBox.Show(DLGS(7), Me.Text, MessageBoxButtons.OKCancel, MessageBoxIcon.Information)
                 If Result = Windows.Forms.DialogResult.OK Then
-                    Restore_Registry(OpenFileDialog1.FileName, ListView1.Items.Item(ListView1.Items.Count - 1).Text)
+                    Restore_Registry(aLV.SubItems(2).Text, aLV.Text)
 
                 End If
                 Exit Sub
@@ -379,7 +378,7 @@ Partial Public Class Main
         Get_DATA_info(OpenFileDialog1.FileName)
         Dim Result_main As DialogResult = KryptonMessageBox.Show(DLGS(7), Me.Text, MessageBoxButtons.OKCancel, MessageBoxIcon.Information)
         If Result_main = Windows.Forms.DialogResult.OK Then
-            Restore_Registry(OpenFileDialog1.FileName, ListView1.Items.Item(ListView1.Items.Count - 1).Text)
+            Restore_Registry(My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Directory.FullName, ListView1.Items.Item(ListView1.Items.Count - 1).Text)
         End If
     End Sub
 End Class

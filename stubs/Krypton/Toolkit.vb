@@ -134,17 +134,25 @@ Namespace ComponentFactory.Krypton.Toolkit
         End Sub
     End Class
 
-    ''' <summary>A button that stays pressed while Checked.</summary>
+    ''' <summary>A button that stays pressed (darker) while Checked; a click toggles it.</summary>
     Public Class KryptonCheckButton
-        Inherits CheckBox
+        Inherits KryptonButton
 
-        Public ReadOnly Property Values As ContentValues
-        Public Property PaletteMode As PaletteMode
+        Private _Checked As Boolean
 
-        Public Sub New()
-            Appearance = Appearance.Button
-            TextAlign = ContentAlignment.MiddleCenter
-            Values = New ContentValues(Me)
+        Public Property Checked As Boolean
+            Get
+                Return _Checked
+            End Get
+            Set(ByVal value As Boolean)
+                _Checked = value
+                BackColor = If(value, SystemColors.ControlDark, SystemColors.Control)
+            End Set
+        End Property
+
+        Protected Overrides Sub OnClick(ByVal e As EventArgs)
+            Checked = Not Checked
+            MyBase.OnClick(e)
         End Sub
     End Class
 
