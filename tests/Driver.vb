@@ -92,8 +92,7 @@ Friend Module Driver
 End Module
 
 ''' <summary>
-''' Answers every message box the program shows on this thread's message loop or another with the
-''' button named Reply, and keeps their texts.
+''' Answers every message box the program shows with the button named Reply, and keeps their texts.
 ''' </summary>
 Friend Class MessageBoxes
     Implements IDisposable
@@ -108,9 +107,7 @@ Friend Class MessageBoxes
             If Box.GetType().Name <> "MessageBoxForm" OrElse Not Box.Visible OrElse Answered.Contains(Box) Then Continue For
             Answered.Add(Box)
             Texts.Add(Box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Box))
-            ' The box may run on a worker thread: it is clicked on its own thread.
-            Dim Button As Button = Box.Controls.OfType(Of Button)().First(Function(B) B.Text = Reply)
-            Box.BeginInvoke(New MethodInvoker(AddressOf Button.PerformClick))
+            Box.Controls.OfType(Of Button)().First(Function(B) B.Text = Reply).PerformClick()
         Next
     End Sub
 

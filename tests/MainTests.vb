@@ -33,8 +33,8 @@ Public Class MainTests
                 Form.KryptonTextBox1.Text = "Before the update"
                 Form.TextBox1.Text = Folder
                 Form.KryptonButton4.PerformClick()
-                WaitFor(Function() Boxes.Texts.Count = Array.IndexOf(Folders, Folder) + 1)
-                Assert.Equal(English("dlg5"), Boxes.Texts.Last())
+                Assert.Equal({English("dlg5")}, Boxes.Texts)
+                Boxes.Texts.Clear()
                 Assert.Equal({".DEFAULT.zip", "SAM.zip", "_DONOTDELETETHIS_BackupInfo.mzrb"}, Directory.GetFiles(Folder).Select(AddressOf Path.GetFileName).OrderBy(Function(N) N, StringComparer.Ordinal))
                 Assert.Equal(File.ReadAllBytes(HiveFile("MACHINE/SAM")), Unzipped(Path.Combine(Folder, "SAM.zip")))
                 Assert.Equal(File.ReadAllBytes(HiveFile("USER/.DEFAULT")), Unzipped(Path.Combine(Folder, ".DEFAULT.zip")))

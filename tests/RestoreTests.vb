@@ -8,7 +8,7 @@ Public Class RestoreTests
         Form.KryptonTextBox1.Text = "Weekly"
         Form.TextBox1.Text = Folder
         Form.KryptonButton4.PerformClick()
-        WaitFor(Function() Boxes.Texts.Contains(English("dlg5")))
+        Assert.Equal({English("dlg5")}, Boxes.Texts)
         Boxes.Texts.Clear()
         Dim Saved As Dictionary(Of String, Byte()) = Hives.ToDictionary(Function(H) H, Function(H) File.ReadAllBytes(HiveFile(H)))
         For Each Hive As String In Hives

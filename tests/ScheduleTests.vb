@@ -28,7 +28,6 @@ Public Class ScheduleTests
                 Dim Pickers As String = String.Concat({Form.KryptonDateTimePicker1, Form.KryptonDateTimePicker2, Form.monthlypick, Form.weeklypick}.Select(Function(C As Control) If(C.Enabled, "1", "0")))
                 Assert.Equal(Type.Item2, Pickers)
                 Form.KryptonButton2.PerformClick()
-                WaitFor(Function() Boxes.Texts.Count > 0)
                 Assert.Equal(English("dlg6"), Boxes.Texts.Last())
                 Boxes.Texts.Clear()
                 ' Mono hands the quoted /tr on without its inner quotes.
@@ -41,7 +40,6 @@ Public Class ScheduleTests
             WaitFor(Function() File.Exists(Shown) AndAlso New FileInfo(Shown).Length > 0)
             Assert.Equal("MzRegistryBackup" & vbLf, File.ReadAllText(Shown))
             Form.KryptonButton8.PerformClick()
-            WaitFor(Function() Boxes.Texts.Count > 0)
             Assert.Equal(English("dlg13"), Boxes.Texts.Single())
             Assert.False(File.Exists(Task))
         End Using
