@@ -2,10 +2,6 @@
 Public Class CommandLineTests
     Private Shared ReadOnly AllHives As String() = {".DEFAULT.zip", "S-1-5-21-1004336348-1177238915-682003330-1001.zip", "SAM.zip", "SECURITY.zip", "SOFTWARE.zip", "SYSTEM.zip", "_DONOTDELETETHIS_BackupInfo.mzrb"}
 
-    Private Shared Function Files(ByVal Folder As String) As String()
-        Return Directory.GetFiles(Folder).Select(AddressOf Path.GetFileName).OrderBy(Function(N) N, StringComparer.Ordinal).ToArray()
-    End Function
-
     <Fact>
     Public Sub BacksUpIntoTheGivenFolderOrTheDatedOne()
         Dim Folder As String = Path.Combine(NewFolder(), "Nightly")

@@ -30,6 +30,11 @@ Friend Module Driver
         Return Folder
     End Function
 
+    ''' <summary>The names of the files in a folder, in ordinal order.</summary>
+    Friend Function Files(ByVal Folder As String) As String()
+        Return Directory.GetFiles(Folder).Select(AddressOf Path.GetFileName).OrderBy(Function(N) N, StringComparer.Ordinal).ToArray()
+    End Function
+
     ''' <summary>Lets the program's windows work until Done holds; fails after a minute.</summary>
     Friend Sub WaitFor(ByVal Done As Func(Of Boolean))
         Dim Limit As Date = Date.Now.AddMinutes(1)

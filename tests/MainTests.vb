@@ -35,7 +35,7 @@ Public Class MainTests
                 Form.KryptonButton4.PerformClick()
                 Assert.Equal({English("dlg5")}, Boxes.Texts)
                 Boxes.Texts.Clear()
-                Assert.Equal({".DEFAULT.zip", "SAM.zip", "_DONOTDELETETHIS_BackupInfo.mzrb"}, Directory.GetFiles(Folder).Select(AddressOf Path.GetFileName).OrderBy(Function(N) N, StringComparer.Ordinal))
+                Assert.Equal({".DEFAULT.zip", "SAM.zip", "_DONOTDELETETHIS_BackupInfo.mzrb"}, Files(Folder))
                 Assert.Equal(File.ReadAllBytes(HiveFile("MACHINE/SAM")), Unzipped(Path.Combine(Folder, "SAM.zip")))
                 Assert.Equal(File.ReadAllBytes(HiveFile("USER/.DEFAULT")), Unzipped(Path.Combine(Folder, ".DEFAULT.zip")))
                 Dim Info As String() = File.ReadAllLines(Path.Combine(Folder, "_DONOTDELETETHIS_BackupInfo.mzrb"))
