@@ -51,7 +51,7 @@ Partial Public Class Main
 
 #End Region
 
-    Dim RegistryHives() As RegistryHive
+    Dim RegistryHives As RegistryHive() = {}
 
 #Region " Restore Regedit "
 

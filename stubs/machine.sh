@@ -10,7 +10,11 @@
 #   mono.config                               Mono's config (MONO_CONFIG), sending kernel32.dll to the
 #                                             stand-in instead of Mono's few built-in functions
 #   bin/                                      schtasks.exe, control and shutdown.exe, each also under
-#                                             the name with a leading backslash, which Mono looks for
+#                                             the name with a leading backslash, which Mono looks for;
+#                                             and MzRegistryBackup, a copy of the Mono runtime that
+#                                             runs the program, so its process bears the program's
+#                                             name as on Windows (Mono names other processes after
+#                                             their executable file)
 #   env                                       the variables that point the program at all of this
 set -e
 machine=$(mkdir -p "$1" && cd "$1" && pwd)
@@ -42,6 +46,9 @@ for program in schtasks.exe control shutdown.exe; do
     ln -sf "$stubs/$program" "$machine/bin/$program"
     ln -sf "$stubs/$program" "$machine/bin/\\$program"
 done
+runtime=$(readlink -f "$(command -v mono)")
+# Replaced only when it changed: a running program's process loses its name with its file.
+cmp -s "$runtime" "$machine/bin/MzRegistryBackup" || cp --remove-destination "$runtime" "$machine/bin/MzRegistryBackup"
 
 cat > "$machine/env" <<END
 export SystemDrive='$drive'

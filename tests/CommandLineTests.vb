@@ -34,11 +34,33 @@ Public Class CommandLineTests
         Assert.Empty(Directory.GetFiles(Folder))
     End Sub
 
-    ''' <summary>Without the Windows API the privileges can't be set: the program says so and goes on.</summary>
+    ''' <summary>A second start closes quietly, before reading the hives, while the first runs on.</summary>
+    <Fact>
+    Public Sub ASecondStartClosesWhileTheFirstRuns()
+        Dim Search As String = "search --onlyvisible --name ""Registry Backup"""
+        Dim Shown As String() = Xdotool(Search)
+        Using First As Process = Launch("")
+            Try
+                WaitFor(Function() Xdotool(Search).Except(Shown).Any())
+                Assert.Equal(0, Run(""))
+                Assert.False(First.HasExited)
+            Finally
+                First.Kill()
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Without the Windows API the privileges can't be set: the program says so and goes on. The
+    ''' machine's runtime would also find the API in its bin's ../lib, so the plain one runs it.
+    ''' </summary>
     <Fact>
     Public Sub GoesOnWithoutPrivileges()
         Dim Folder As String = NewFolder()
-        Assert.Equal(3, Run("-b " & Folder, Sub(Start) Start.EnvironmentVariables.Remove("LD_LIBRARY_PATH")))
+        Assert.Equal(3, Run("-b " & Folder, Sub(Start)
+                                                 Start.FileName = "mono"
+                                                 Start.EnvironmentVariables.Remove("LD_LIBRARY_PATH")
+                                             End Sub))
         Assert.Equal({"_DONOTDELETETHIS_BackupInfo.mzrb"}, Files(Folder))
     End Sub
 End Class

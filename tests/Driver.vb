@@ -46,14 +46,25 @@ Friend Module Driver
     End Sub
 
     ''' <summary>
-    ''' Runs MzRegistryBackup.exe with the arguments (Change may alter its environment), clicking
-    ''' OK on each message box it shows, and gives the number of boxes.
+    ''' Starts MzRegistryBackup.exe with the arguments, through the machine's runtime that bears the
+    ''' program's name; Change may alter its environment.
+    ''' </summary>
+    Friend Function Launch(ByVal Arguments As String, Optional ByVal Change As Action(Of ProcessStartInfo) = Nothing) As Process
+        Dim Start As New ProcessStartInfo("MzRegistryBackup", "MzRegistryBackup.exe " & Arguments) With {.UseShellExecute = False, .WorkingDirectory = AppFolder, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        If Change IsNot Nothing Then Change(Start)
+        Return Process.Start(Start)
+    End Function
+
+    ''' <summary>
+    ''' Runs MzRegistryBackup.exe as Launch does, clicking OK on each message box it shows, checks
+    ''' that it writes no exception to its output (Mono's forms write there what a handler throws)
+    ''' or its standard error, and gives the number of boxes.
     ''' </summary>
     Friend Function Run(ByVal Arguments As String, Optional ByVal Change As Action(Of ProcessStartInfo) = Nothing) As Integer
-        Dim Start As New ProcessStartInfo("mono", "MzRegistryBackup.exe " & Arguments) With {.UseShellExecute = False, .WorkingDirectory = AppFolder}
-        If Change IsNot Nothing Then Change(Start)
         Dim Clicked As New HashSet(Of String)
-        Using Program As Process = Process.Start(Start)
+        Using Program As Process = Launch(Arguments, Change)
+            Dim Output As Tasks.Task(Of String) = Program.StandardOutput.ReadToEndAsync()
+            Dim Errors As Tasks.Task(Of String) = Program.StandardError.ReadToEndAsync()
             Dim Limit As Date = Date.Now.AddMinutes(1)
             Do Until Program.WaitForExit(300)
                 For Each OK As String In Xdotool("search --onlyvisible --name ^OK$")
@@ -62,6 +73,7 @@ Friend Module Driver
                 Next
                 If Date.Now > Limit Then Program.Kill() : Throw New TimeoutException()
             Loop
+            Assert.DoesNotContain("Exception", Output.Result & Errors.Result)
         End Using
         Return Clicked.Count
     End Function
@@ -87,7 +99,7 @@ Friend Module Driver
         Chooser.Start()
     End Sub
 
-    Private Function Xdotool(ByVal Arguments As String) As String()
+    Friend Function Xdotool(ByVal Arguments As String) As String()
         Using Tool As Process = Process.Start(New ProcessStartInfo("xdotool", Arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True})
             Dim Output As String = Tool.StandardOutput.ReadToEnd()
             Tool.WaitForExit()
