@@ -50,17 +50,11 @@ Public Class CommandLineTests
         End Using
     End Sub
 
-    ''' <summary>
-    ''' Without the Windows API the privileges can't be set: the program says so and goes on. The
-    ''' machine's runtime would also find the API in its bin's ../lib, so the plain one runs it.
-    ''' </summary>
+    ''' <summary>Without the Windows API the privileges can't be set: the program says so and goes on.</summary>
     <Fact>
     Public Sub GoesOnWithoutPrivileges()
         Dim Folder As String = NewFolder()
-        Assert.Equal(3, Run("-b " & Folder, Sub(Start)
-                                                 Start.FileName = "mono"
-                                                 Start.EnvironmentVariables.Remove("LD_LIBRARY_PATH")
-                                             End Sub))
+        Assert.Equal(3, Run("-b " & Folder, Sub(Start) Start.EnvironmentVariables.Remove("LD_LIBRARY_PATH")))
         Assert.Equal({"_DONOTDELETETHIS_BackupInfo.mzrb"}, Files(Folder))
     End Sub
 End Class
