@@ -44,7 +44,7 @@ Partial Public Class Form1
 
         Catch ex As ApplicationException
             ' Only ApplicationException is handled here. I/O errors go to the caller, where Build
-            ' skips that hive.
+            ' skips that hive and names it.
             MessageBox.Show(ex.Message, "An Error occured during compression", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             ' make sure we allways close all streams 
@@ -85,8 +85,8 @@ Partial Public Class Form1
             ' specifying the original uncompressed file length. 
             ReDim quartetBuffer(4)
             ' This is the offset of the four-byte length trailer. A file shorter than four bytes
-            ' gives a negative offset and throws, and the restore loop's Catch then skips that
-            ' archive.
+            ' gives a negative offset and throws, and the restore loop's Catch then names that
+            ' archive's hive.
             Dim compressedLength As Integer = CInt(sourceStream.Length) - 4
 
             sourceStream.Position = compressedLength
@@ -237,7 +237,7 @@ Partial Public Class Form1
             SetPrivilege("SeBackupPrivilege")
         Catch ex As Exception
             ' If the privileges cannot be enabled, only a message is shown. Loading continues, and
-            ' hives that then fail to save or replace are skipped.
+            ' hives that then fail to save or replace are skipped and named.
             MessageBox.Show("You don't have required privilege to use this program , make sure that you run this program " _
             & "as a member of administrator group", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -259,9 +259,8 @@ Partial Public Class Form1
         End If
         If LV.CheckedItems.Count > 0 Then
             If MsgBox("It is recommended to close any open programs, before continuing! Proceed?", MsgBoxStyle.OkCancel, "Gartalin Registry Backup") = MsgBoxResult.Ok Then
-               Dim back As New System.ComponentModel.BackgroundWorker
-               AddHandler back.DoWork, AddressOf StartBuild
-               back.RunWorkerAsync()
+                ' On this thread, which owns the controls StartBuild changes; Build keeps them painting.
+                StartBuild(Me, Nothing)
             End If
         End If
     End Sub
@@ -295,24 +294,36 @@ Partial Public Class Form1
         ' The date is GMT. The file holds the date, the separator and the description, and
         ' RestorePoints splits it at the last separator.
         My.Computer.FileSystem.WriteAllText(NameOfFolder & "\BackInfo.mzb", My.Computer.Clock.GmtTime & "!<!>!" & KryptonTextBox1.Text, True)
-        Build()
+        Dim failed As String = Build()
         Me.TopMost = False
         Me.KryptonButton1.Enabled = True
         Me.KryptonCheckButton12.Enabled = True
         Me.KryptonButton3.Enabled = True
-        KryptonLabel1.Text = "Backup created successfully!"
+        KryptonLabel1.Text = If(failed = "", "Backup created successfully!", "Backup finished with errors!")
         tiginetai = True
         KryptonPanel1.Cursor = Cursors.Default
         Me.Cursor = Cursors.Default
         Label3.Visible = False
-        MsgBox("Registry have backed up successfully!", MsgBoxStyle.Information, "Gartalin Registry Optimizer")
+        If failed = "" Then
+            MsgBox("Registry have backed up successfully!", MsgBoxStyle.Information, "Gartalin Registry Optimizer")
+        Else
+            MsgBox(failed, MsgBoxStyle.Critical, "Gartalin Registry Backup")
+        End If
     End Sub
 
-    Private Sub Build()
+    ''' <summary>
+    ''' Gives each hive that could not be saved with its reason, one per line, or "" when all were.
+    ''' </summary>
+    Private Function Build() As String
+        ' RegSaveKey refuses a file that exists, so an earlier backup's or restore's temp files go
+        ' first.
+        CleanTempFiles()
+        Dim failed As String = ""
        For Each lvi As ListViewItem In LV.CheckedItems
             Dim hive As RegistryHive = DirectCast(lvi.Tag, RegistryHive)
             Dim tempFile As String = hive.Path & TempFileExt
             KryptonLabel1.Text = "Backing up: " & hive.Name
+            Application.DoEvents()
             Dim keySize As Long = 0
             Try
                 hive.SaveKey(tempFile, keySize)
@@ -322,15 +333,16 @@ Partial Public Class Form1
                 ' "C.zip". The restore step finds it by matching the end of hive.Name, so both
                 ' sides must keep this naming.
                 Me.CompressFile(tempFile, NameOfFolder & "\" & hive.Name.Remove(0, hlepas + 1) & ".zip")
-            Catch
+            Catch ex As Exception
                 'Skip current hive  
+                failed &= hive.Name & ": " & ex.Message & vbCrLf
             End Try
             ' PB.Step is 1, so the bar advances once per checked hive, matching PB.Maximum whether
             ' the hive was saved or skipped.
             PB.PerformStep()
         Next
-
-    End Sub
+        Return failed
+    End Function
 
  
 #End Region
@@ -355,6 +367,10 @@ Partial Public Class Form1
         Label3.Visible = True
         PB.Value = 0
         PB.Maximum = LV.Items.Count
+        ' An earlier backup's temp files go first, so a hive the restore point holds no archive for
+        ' is left as it is.
+        CleanTempFiles()
+        Dim failed As String = ""
         For Each lvi As ListViewItem In LV.Items
             Dim hive As RegistryHive = DirectCast(lvi.Tag, RegistryHive)
             Dim tempFile As String = hive.Path & TempFileExt
@@ -366,7 +382,8 @@ Partial Public Class Form1
                     If hive.Name.EndsWith(Veroxa.Name.Replace(".zip", "")) = True Then
                         Me.DecompressFile(filess, tempFile)
                     End If
-                Catch
+                Catch ex As Exception
+                    failed &= hive.Name & ": " & ex.Message & vbCrLf
                 End Try
             Next
             If IO.File.Exists(tempFile) Then
@@ -375,14 +392,19 @@ Partial Public Class Form1
                     ' The hive's previous file is kept as hive.Path plus ".bak", and Form1_Load
                     ' deletes these on the next start.
                     hive.ReplaceKey(tempFile, backupFile)
-                Catch
+                Catch ex As Exception
                     'skip current hive 
+                    failed &= hive.Name & ": " & ex.Message & vbCrLf
                 End Try
             End If
             PB.PerformStep()
         Next
-        MsgBox("Registry backup, restored successfully! Please, restart your PC for changes to take effect.", MsgBoxStyle.Information, "Gartalin Registry Backup")
-        KryptonLabel1.Text = "Backup file, restored successfully! Please, restart."
+        If failed = "" Then
+            MsgBox("Registry backup, restored successfully! Please, restart your PC for changes to take effect.", MsgBoxStyle.Information, "Gartalin Registry Backup")
+        Else
+            MsgBox(failed, MsgBoxStyle.Critical, "Gartalin Registry Backup")
+        End If
+        KryptonLabel1.Text = If(failed = "", "Backup file, restored successfully! Please, restart.", "Restore finished with errors!")
         tiginetai = True
         Me.KryptonCheckButton11.Enabled = False
         Me.KryptonButton2.Enabled = True
@@ -390,8 +412,8 @@ Partial Public Class Form1
         KryptonPanel1.Cursor = Cursors.Default
         Me.Cursor = Cursors.Default
         ' Blocks a second restore in this session, since the replaced hives only take effect after
-        ' a restart.
-        notallowrestore = True
+        ' a restart. A restore that failed for a hive can be tried again.
+        notallowrestore = (failed = "")
         Label3.Visible = False
     End Sub
 

@@ -81,6 +81,8 @@ Partial Public Class Main
         TableLayoutPanel1.Enabled = False
 
         Application.DoEvents()
+        ' Each hive that could not be restored, with its reason, one per line.
+        Dim failed As String = ""
         For Each LVI As ListViewItem In LV.Items
             Dim Hive As RegistryHive = LVI.Tag
             ' Path of temporary file to decompress to
@@ -88,7 +90,7 @@ Partial Public Class Main
             'Load all files
             For Each currentfile As String In My.Computer.FileSystem.GetFiles(path, FileIO.SearchOption.SearchTopLevelOnly, "*.zip")
                 ' Every zip in the folder is checked against every hive. A file that fails here is
-                ' skipped and the next one is still tried.
+                ' noted and the next one is still tried.
                 Try
 
                     Dim finfo As FileInfo = My.Computer.FileSystem.GetFileInfo(currentfile)
@@ -108,31 +110,34 @@ Partial Public Class Main
 
                         ' Replace current key (if exists) with the one from the decompressed file
                         Try
-                            ' A hive that cannot be replaced is skipped without notice, and the
-                            ' progress bar still advances for it.
+                            ' A hive that cannot be replaced is noted, and the progress bar still
+                            ' advances for it.
                             Hive.ReplaceKey(CurrentTempFilePath, bakpath)
-                        Catch
-                            ' Key could not be replaced. Do nothing
+                        Catch ex As Exception
+                            failed &= Hive.Name & ": " & ex.Message & vbCrLf
                         End Try
 
                     End If
 
-                Catch
-                    ' Do nothing
+                Catch ex As Exception
+                    failed &= Hive.Name & ": " & ex.Message & vbCrLf
                 End Try
             Next
             PB.Value += 1
         Next
 
-        ' Locks further restores, since the replaced hives only load after a restart.
-        notallowrestore = True
+        ' Locks further restores, since the replaced hives only load after a restart. A restore
+        ' that failed for a hive is reported instead of asking to restart, and can be tried again.
+        notallowrestore = (failed = "")
 
         BackupPanel.Visible = False
         RestorePanel.Visible = True
         WorkingPanel.Visible = False
         TableLayoutPanel1.Enabled = True
 
-        If KryptonMessageBox.Show(DLGS(10), "Gartalin Registry Backup", MessageBoxButtons.OKCancel, MessageBoxIcon.Information) = Windows.Forms.DialogResult.OK Then
+        If failed <> "" Then
+            KryptonMessageBox.Show(failed, "Gartalin Registry Backup", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ElseIf KryptonMessageBox.Show(DLGS(10), "Gartalin Registry Backup", MessageBoxButtons.OKCancel, MessageBoxIcon.Information) = Windows.Forms.DialogResult.OK Then
             Shell(Environment.SystemDirectory & "\shutdown.exe -r -t 0", vbHide)
             ' The RunOnce entry starts the program with -backok at the next logon, which shows the
             ' message that the restore finished.
@@ -271,12 +276,14 @@ Partial Public Class Main
                     End If
                 Catch
                     Me.Close()
+                    Exit Sub
                 End Try
                 Load_backup_helper(pathn)
             End If
         ElseIf rrs.StartsWith("-r") Then
-            ' Same layout as -b: the flag, one space, then an optionally quoted folder.
-            Dim pathn As String = rrs.Remove(0, 3)
+            ' Same layout as -b: the flag, one space, then an optionally quoted folder. Mid gives ""
+            ' for "-r" alone.
+            Dim pathn As String = Mid(rrs, 4)
             pathn = pathn.Replace(Chr(34), "").Replace(Chr(39), "")
             If My.Computer.FileSystem.DirectoryExists(pathn) Then
                 Restore_Registry(pathn, "")

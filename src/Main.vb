@@ -192,21 +192,29 @@ Partial Public Class Main
         StartBuild()
     End Sub
     Private Sub StartBuild()
-        BuildingRegistry()
+        Dim failed As String = BuildingRegistry()
 
         BackupPanel.Visible = True
         WorkingPanel.Visible = False
         TableLayoutPanel1.Enabled = True
-        ' The info file is appended to, with the name and date separated by vbCr. Get_DATA_info
+        ' The info file is appended to, the name and the date each ended by vbCr. Get_DATA_info
         ' reads only its first two lines, so later builds into the same folder leave the listed
         ' name and date unchanged.
-        My.Computer.FileSystem.WriteAllText(TextBox1.Text & "\" & "_DONOTDELETETHIS_BackupInfo.mzrb", KryptonTextBox1.Text & vbCr & DateTime.Now, True)
+        My.Computer.FileSystem.WriteAllText(TextBox1.Text & "\" & "_DONOTDELETETHIS_BackupInfo.mzrb", KryptonTextBox1.Text & vbCr & DateTime.Now & vbCr, True)
         Me.Cursor = Cursors.Arrow
-        KryptonMessageBox.Show(DLGS(5), "Gartalin Registry Backup", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        If failed = "" Then
+            KryptonMessageBox.Show(DLGS(5), "Gartalin Registry Backup", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Else
+            KryptonMessageBox.Show(failed, "Gartalin Registry Backup", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
     End Sub
-    Private Sub BuildingRegistry()
+    ''' <summary>
+    ''' Gives each hive that could not be saved with its reason, one per line, or "" when all were.
+    ''' </summary>
+    Private Function BuildingRegistry() As String
         ' RegSaveKey refuses a file that exists, so an earlier backup's temp files go first.
         CleanTempFiles()
+        Dim failed As String = ""
         Dim litem As ListViewItem
         For Each litem In LV.CheckedItems
             ' LoadLV sets Tag only for hives that exist, so every checked row here carries a
@@ -227,13 +235,15 @@ Partial Public Class Main
                 ' The content is a gzip stream despite the .zip extension, and DecompressFile
                 ' reads it back. FileMode.Create overwrites an earlier archive of the same name.
                 CompressFile(reghv_to_inta, TextBox1.Text & "\" & reghv.Name.Remove(0, lastslash + 1) & ".zip")
-            Catch
+            Catch ex As Exception
+                failed &= reghv.Name & ": " & ex.Message & vbCrLf
             End Try
-            ' A failing hive is skipped silently, but the progress bar still advances so it
-            ' reaches its maximum.
+            ' A failing hive is skipped, but the progress bar still advances so it reaches its
+            ' maximum.
             PB.Value += 1
         Next
-    End Sub
+        Return failed
+    End Function
     Private Sub backloc_TextChanged() Handles backloc.Click
         If My.Computer.FileSystem.DirectoryExists(backloc.Text) Then FolderBrowserDialog2.SelectedPath = backloc.Text
         Dim Result As DialogResult = FolderBrowserDialog2.ShowDialog()
@@ -257,7 +267,8 @@ Partial Public Class Main
         Dim task As String = "/tr " & Chr(34) & "\" & Chr(34) & Application.StartupPath.ToString & "\MzRegistryBackup.exe\" & Chr(34) & " -b " & backloc.Text.Replace(Chr(34), "") & Chr(34) & " "
         ' HH gives 24-hour time, as /st expects.
         Dim starttime As String = "/st " & KryptonDateTimePicker2.Value.ToString("HH:mm:ss") & " "
-        Dim startdate As String = "/sd " & KryptonDateTimePicker1.Value.Date.ToString & " "
+        ' The date alone, in the short format: a time after it would be an argument of its own.
+        Dim startdate As String = "/sd " & KryptonDateTimePicker1.Value.ToShortDateString & " "
         Dim every As String = ""
         Dim montlydy As String = "/d " & monthlypick.Value & " "
         ' The first three letters of the chosen day become the /d value, so "Monday" becomes
@@ -277,7 +288,7 @@ Partial Public Class Main
         If KryptonRadioButton3.Checked Then Shell(args & task & schedule & starttime & every, AppWinStyle.NormalFocus, True)
         If KryptonRadioButton4.Checked Then Shell(args & task & schedule & weeklyst & starttime & every, AppWinStyle.NormalFocus, True)
         If KryptonRadioButton5.Checked Then Shell(args & task & schedule & montlydy & starttime & every, AppWinStyle.NormalFocus, True)
-        If KryptonRadioButton6.Checked Then Shell(args & task & schedule & starttime & every, AppWinStyle.NormalFocus, True)
+        If KryptonRadioButton6.Checked Then Shell(args & task & schedule & startdate & starttime & every, AppWinStyle.NormalFocus, True)
         ' The onstart type takes no start time or day.
         If KryptonRadioButton7.Checked Then Shell(args & task & schedule & every, AppWinStyle.NormalFocus, True)
         KryptonMessageBox.Show(DLGS(6), "Gartalin Registry Backup", MessageBoxButtons.OK, MessageBoxIcon.Information)

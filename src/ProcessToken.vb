@@ -17,8 +17,16 @@ Public Class ProcessToken
         Return GetFromProcessHandle(Kernel32.GetCurrentProcess)
     End Function
 
+    ''' <summary>
+    ''' The process handle is closed once the token is open; the token stays valid without it.
+    ''' </summary>
     Public Shared Function GetFromProcessID(ByVal ProcessID As Integer) As ProcessToken
-        Return GetFromProcessHandle(Kernel32.OpenProcess(ProcessAccess.QueryInformation, False, ProcessID))
+        Dim ProcessHandle As IntPtr = Kernel32.OpenProcess(ProcessAccess.QueryInformation, False, ProcessID)
+        Try
+            Return GetFromProcessHandle(ProcessHandle)
+        Finally
+            Kernel32.CloseHandle(ProcessHandle)
+        End Try
     End Function
 
     Public Shared Function GetFromProcess(ByVal Process As Process) As ProcessToken

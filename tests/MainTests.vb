@@ -46,6 +46,20 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub NamesAHiveItCannotSaveInsteadOfReportingSuccess()
+        Dim Folder As String = NewFolder()
+        Directory.CreateDirectory(Path.Combine(Folder, "SAM.zip"))
+        Using Boxes As New MessageBoxes, Form As New Main()
+            Form.Show()
+            Form.KryptonTextBox1.Text = "Partial"
+            Form.TextBox1.Text = Folder
+            Form.KryptonButton4.PerformClick()
+            Assert.StartsWith("\REGISTRY\MACHINE\SAM: ", Boxes.Texts.Single())
+            Assert.Contains("SYSTEM.zip", Files(Folder))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CompleteBackupChecksEveryHiveAndLocksTheList()
         Using Form As New Main()
             Form.Show()

@@ -63,6 +63,31 @@ Public Class RestoreTests
     End Sub
 
     <Fact>
+    Public Sub NamesTheHivesItCannotRestoreAndLetsItBeTriedAgain()
+        Dim Folder As String = Path.Combine(AppFolder, "Backups", Guid.NewGuid().ToString("N"))
+        Dim Unwritable As String = HiveFile("MACHINE/SAM") & ".bak"
+        Using Boxes As New MessageBoxes, Form As New Main()
+            Form.Show()
+            Dim Saved As Dictionary(Of String, Byte()) = BackUp(Form, Boxes, Folder)
+            File.WriteAllBytes(Path.Combine(Folder, "SOFTWARE.zip"), New Byte(9) {})
+            Directory.CreateDirectory(Unwritable)
+            Try
+                Form.RestoreButton.PerformClick()
+                Row(Form, Folder).Selected = True
+                Form.KryptonButton7.PerformClick()
+            Finally
+                Directory.Delete(Unwritable)
+            End Try
+            Assert.Contains("\REGISTRY\MACHINE\SAM: ", Boxes.Texts.Single())
+            Assert.Contains("\REGISTRY\MACHINE\SOFTWARE: ", Boxes.Texts.Single())
+            Assert.Equal(Saved("USER/.DEFAULT"), File.ReadAllBytes(HiveFile("USER/.DEFAULT")))
+            Form.KryptonButton7.PerformClick()
+            Assert.StartsWith("\REGISTRY\MACHINE\SOFTWARE: ", Boxes.Texts.Last())
+            Assert.Equal(Saved("MACHINE/SAM"), File.ReadAllBytes(HiveFile("MACHINE/SAM")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub BrowsedBackupIsListedOnceAndRestoredOnce()
         Dim Folder As String = NewFolder()
         Using Boxes As New MessageBoxes, Form As New Main()

@@ -16,13 +16,15 @@ Public Class ScheduleTests
             Click(Form.backloc)
             Assert.Equal(AppFolder, Form.backloc.Text)
             Form.KryptonDateTimePicker2.Value = Date.Today.AddHours(13.75)
+            Form.KryptonDateTimePicker1.Value = Date.Today.AddDays(3)
+            Dim Once As String = "/sc once" & vbLf & "/sd " & Date.Today.AddDays(3).ToShortDateString() & vbLf & "/st 13:45:00" & vbLf
             Form.weeklypick.SelectedIndex = 2
             Form.monthlypick.Value = 17
-            For Each Type In {(Form.KryptonRadioButton6, "1100", "/sc once" & vbLf & "/st 13:45:00" & vbLf),
+            For Each Type In {(Form.KryptonRadioButton6, "1100", Once),
                               (Form.KryptonRadioButton4, "0101", "/sc weekly" & vbLf & "/d Wed" & vbLf & "/st 13:45:00" & vbLf),
                               (Form.KryptonRadioButton3, "0100", "/sc daily" & vbLf & "/st 13:45:00" & vbLf),
                               (Form.KryptonRadioButton5, "0110", "/sc monthly" & vbLf & "/d 17" & vbLf & "/st 13:45:00" & vbLf),
-                              (Form.KryptonRadioButton6, "1100", "/sc once" & vbLf & "/st 13:45:00" & vbLf),
+                              (Form.KryptonRadioButton6, "1100", Once),
                               (Form.KryptonRadioButton7, "0000", "/sc onstart" & vbLf)}
                 Type.Item1.Checked = True
                 Dim Pickers As String = String.Concat({Form.KryptonDateTimePicker1, Form.KryptonDateTimePicker2, Form.monthlypick, Form.weeklypick}.Select(Function(C As Control) If(C.Enabled, "1", "0")))
