@@ -401,10 +401,11 @@ Partial Public Class Form1
         Next
         If failed = "" Then
             MsgBox("Registry backup, restored successfully! Please, restart your PC for changes to take effect.", MsgBoxStyle.Information, "Gartalin Registry Backup")
+            KryptonLabel1.Text = "Backup file, restored successfully! Please, restart."
         Else
             MsgBox(failed, MsgBoxStyle.Critical, "Gartalin Registry Backup")
+            KryptonLabel1.Text = "Restore finished with errors!"
         End If
-        KryptonLabel1.Text = If(failed = "", "Backup file, restored successfully! Please, restart.", "Restore finished with errors!")
         tiginetai = True
         Me.KryptonCheckButton11.Enabled = False
         Me.KryptonButton2.Enabled = True
