@@ -164,10 +164,9 @@ Partial Public Class Main
 #End Region
 
     ''' <summary>
-    ''' Runs on Click despite its name. The browser opens at the typed folder only if that folder
-    ''' exists.
+    ''' The browser opens at the typed folder only if that folder exists.
     ''' </summary>
-    Private Sub TextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.Click
+    Private Sub TextBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.Click
         If My.Computer.FileSystem.DirectoryExists(TextBox1.Text) Then
             FolderBrowserDialog1.SelectedPath = TextBox1.Text
         End If
@@ -186,8 +185,8 @@ Partial Public Class Main
         Dim procname As String = Diagnostics.Process.GetCurrentProcess.ProcessName
         ' Any second process with the same name closes this one, so only the first instance keeps
         ' running.
-        Dim pname As Integer = Diagnostics.Process.GetProcessesByName(procname).Length
-        If pname > 1 Then
+        Dim instances As Integer = Diagnostics.Process.GetProcessesByName(procname).Length
+        If instances > 1 Then
             Me.Close()
             Exit Sub
         End If
@@ -209,8 +208,8 @@ Partial Public Class Main
         Try
             ' The "/" in a .NET format is the culture's date separator, so Replace only changes it
             ' where that separator is "/". The result is a folder such as Backups\dd_MM_yyyy.
-            TextBox1.Text = Application.StartupPath.ToString & "\Backups\" & DateTime.Today.Date.ToString("dd/MM/yyyy").Replace("/", "_")
-            backloc.Text = Application.StartupPath.ToString & "\Backups\Sheduled_" & DateTime.Today.Date.ToString("dd/MM/yyyy").Replace("/", "_")
+            TextBox1.Text = Application.StartupPath & "\Backups\" & DateTime.Today.Date.ToString("dd/MM/yyyy").Replace("/", "_")
+            backloc.Text = Application.StartupPath & "\Backups\Sheduled_" & DateTime.Today.Date.ToString("dd/MM/yyyy").Replace("/", "_")
             ' Keeps scheduled runs from being set in the past.
             KryptonDateTimePicker1.MinDate = DateTime.Today.Date
         Catch
@@ -227,14 +226,14 @@ Partial Public Class Main
         BackupButton_Click()
 
         ' Everything after the executable name, as one string. Any argument at all hides the form.
-        Dim rrs As String = Microsoft.VisualBasic.Command()
+        Dim commandLine As String = Microsoft.VisualBasic.Command()
 
-        If Not rrs = "" Then
+        If Not commandLine = "" Then
             Me.Hide()
         End If
 
         ' This must be tested before the -b checks, because "-backok" also starts with "-b".
-        If rrs.Contains("-backok") Then
+        If commandLine.Contains("-backok") Then
             Me.Hide()
             KryptonMessageBox.Show(DLGS(11), "Gartalin Registry Backup", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.Close()
@@ -242,16 +241,16 @@ Partial Public Class Main
         End If
 
         ' Backup and restore together are refused.
-        If rrs.Contains("-b") And rrs.Contains("-r") Then
+        If commandLine.Contains("-b") And commandLine.Contains("-r") Then
             Me.Close()
             Exit Sub
         End If
 
-        If rrs.StartsWith("-b") Then
+        If commandLine.StartsWith("-b") Then
             ' Anything longer than "-b" plus a short tail is treated as a path. Remove(0, 3) drops
             ' "-b" and one space, then quotes are stripped. For example, -b "C:\Bk" becomes C:\Bk.
-            If rrs.Length > 5 Then
-                Dim pathn As String = rrs.Remove(0, 3)
+            If commandLine.Length > 5 Then
+                Dim pathn As String = commandLine.Remove(0, 3)
                 pathn = pathn.Replace(Chr(34), "").Replace(Chr(39), "")
                 If My.Computer.FileSystem.DirectoryExists(pathn) Then
                     Load_backup_helper(pathn)
@@ -280,10 +279,10 @@ Partial Public Class Main
                 End Try
                 Load_backup_helper(pathn)
             End If
-        ElseIf rrs.StartsWith("-r") Then
+        ElseIf commandLine.StartsWith("-r") Then
             ' Same layout as -b: the flag, one space, then an optionally quoted folder. Mid gives ""
             ' for "-r" alone.
-            Dim pathn As String = Mid(rrs, 4)
+            Dim pathn As String = Mid(commandLine, 4)
             pathn = pathn.Replace(Chr(34), "").Replace(Chr(39), "")
             If My.Computer.FileSystem.DirectoryExists(pathn) Then
                 Restore_Registry(pathn, "")

@@ -6,16 +6,15 @@ Partial Public Class Main
 
     ''' <summary>
     ''' Tries the requested language first, then English. After a second failure it closes the form.
-    ''' Load_Languages counts the failed attempts.
     ''' </summary>
     Private Sub Load_Translation(ByVal Language)
-        Dim Load_Languages As Integer = 0
+        Dim Failed_Loads As Integer = 0
 
 RETRY:
         Try
             ' The count reaches 2 only after English has also failed. Stopping here ends the retry
             ' loop.
-            If Load_Languages = 2 Then
+            If Failed_Loads = 2 Then
                 KryptonMessageBox.Show("Fatal error while loading language file (" & Language & ")", "Gartalin Registry Backup", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.Close()
                 Exit Sub
@@ -49,9 +48,9 @@ RETRY:
                 KryptonLabel4.Text = xNode("dsc").InnerText
                 KryptonLabel9.Text = xNode("bckl").InnerText
                 KryptonButton4.Text = xNode("crbn").InnerText
-                LV.Columns(0).Text = xNode("col0").InnerText
-                LV.Columns(1).Text = xNode("col1").InnerText
-                LV.Columns(2).Text = xNode("col2").InnerText
+                LV.Columns(ListViewColumn.Name).Text = xNode("col0").InnerText
+                LV.Columns(ListViewColumn.Path).Text = xNode("col1").InnerText
+                LV.Columns(ListViewColumn.Size).Text = xNode("col2").InnerText
                 Back_Strs(1) = xNode("cbvp").InnerText
                 Back_Strs(3) = xNode("bup").InnerText
                 Back_Strs(4) = xNode("crep").InnerText
@@ -144,12 +143,12 @@ RETRY:
         Catch
             ' The notice appears only on the first failure. When English itself fails, only the
             ' fatal message is shown.
-            If Load_Languages = 0 Then
+            If Failed_Loads = 0 Then
                 KryptonMessageBox.Show("An error has occurred, while loading the language file. The default language file (English) will be loaded.", "Gartalin Registry Backup", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
             Language = "English"
-            Load_Languages = Load_Languages + 1
+            Failed_Loads = Failed_Loads + 1
             GoTo RETRY
         End Try
 

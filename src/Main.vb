@@ -52,19 +52,19 @@ Partial Public Class Main
         Next
     End Sub
     Private Sub LoadLV()
-        Dim tmplistit As ListViewItem
+        Dim row As ListViewItem
         For Each Reghive In RegistryHives
             ' The row is added before the existence check and removed again, so only existing
             ' hives remain listed.
-            tmplistit = LV.Items.Add(Reghive.Name)
-            tmplistit.SubItems.Add(Reghive.Path)
-            tmplistit.Checked = Reghive.Exists
+            row = LV.Items.Add(Reghive.Name)
+            row.SubItems.Add(Reghive.Path)
+            row.Checked = Reghive.Exists
             If Not Reghive.Exists Then
-                tmplistit.Remove() : Continue For
+                row.Remove() : Continue For
             End If
             ' Integer division truncates, so 2047 bytes lists as 1 KB.
-            tmplistit.SubItems.Add(Reghive.Size \ 1024)
-            tmplistit.Tag = Reghive
+            row.SubItems.Add(Reghive.Size \ 1024)
+            row.Tag = Reghive
         Next
     End Sub
     Private Sub CompressFile(ByVal sourceFile As String, ByVal destinationFile As String)
@@ -78,7 +78,7 @@ Partial Public Class Main
             infile = New FileStream(sourceFile, FileMode.Open, FileAccess.Read, FileShare.Read)
             ' The whole hive copy is read into one array, so its length must fit in an Int32.
             ReDim Buffer(CInt(infile.Length) - 1)
-            Dim Red As Integer = infile.Read(Buffer, 0, Buffer.Length)
+            infile.Read(Buffer, 0, Buffer.Length)
             outfile = New FileStream(destinationFile, FileMode.Create, FileAccess.Write)
             ' leaveOpen is True, so closing the GZipStream leaves outfile open. The Finally closes
             ' the compressor before outfile so the gzip trailer is written while the file is still
@@ -112,8 +112,8 @@ Partial Public Class Main
             Dim Original_File_Length As Int32 ' File size
             Dim Original_File_Content As Byte() ' File contents
             Dim File_Pointer As Integer = 0
-            Dim Red_Bytes As Integer ' Bytes red
-            Dim Total_Red_Bytes As Integer
+            Dim Read_Bytes As Integer ' Bytes read
+            Dim Total_Read_Bytes As Integer
             ' The last 4 bytes of a gzip file hold the uncompressed length, little-endian (RFC
             ' 1952). Position is reset to 0 afterwards because the GZipStream reads from infile's
             ' current position.
@@ -125,18 +125,18 @@ Partial Public Class Main
             ' one at offset = length that returns 0, stays inside the array. For a 250-byte
             ' original, the array is 351 bytes and the reads start at 0, 100, 200 and 250.
             ReDim Original_File_Content(Original_File_Length + 100)
-            ' Read the decompressed bytes from the GZipStream in chuncks of 100 bytes.
+            ' Read the decompressed bytes from the GZipStream in chunks of 100 bytes.
             Do
-                Red_Bytes = Decompress_Stream.Read(Original_File_Content, File_Pointer, 100)
-                If Red_Bytes = 0 Then Exit Do
-                File_Pointer += Red_Bytes
-                Total_Red_Bytes += Red_Bytes
+                Read_Bytes = Decompress_Stream.Read(Original_File_Content, File_Pointer, 100)
+                If Read_Bytes = 0 Then Exit Do
+                File_Pointer += Read_Bytes
+                Total_Read_Bytes += Read_Bytes
             Loop
             ' Create a new File stream and write ALL the stream into the Destination File
 
             outfile = New FileStream(destinationFile, FileMode.Create)
             ' Only the bytes actually decompressed are written, never the spare tail of the array.
-            outfile.Write(Original_File_Content, 0, Total_Red_Bytes)
+            outfile.Write(Original_File_Content, 0, Total_Read_Bytes)
             outfile.Flush()
         Catch ex As ApplicationException
             KryptonMessageBox.Show(ex.Message, "An Error occured during compression", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -220,21 +220,21 @@ Partial Public Class Main
             ' LoadLV sets Tag only for hives that exist, so every checked row here carries a
             ' RegistryHive.
             Dim reghv As RegistryHive = litem.Tag
-            Dim reghv_to_inta As String = reghv.Path & TempFileExt
-            Dim CI As Integer = 0
+            Dim tempFile As String = reghv.Path & TempFileExt
+            Dim keySize As Long = 0
             KryptonLabel1.Text = Back_Strs(3) & " " & reghv.Name
             KryptonLabel8.Text = Back_Strs(4) & " " & reghv.Path
             Application.DoEvents()
             Try
 
-                reghv.SaveKey(reghv_to_inta, CI)
+                reghv.SaveKey(tempFile, keySize)
                 ' The archive is named after the last segment of the hive name. "HKLM\SOFTWARE"
                 ' becomes "SOFTWARE.zip", and a name without a backslash gives -1 here and is used
                 ' whole.
                 Dim lastslash As Integer = reghv.Name.LastIndexOf("\")
                 ' The content is a gzip stream despite the .zip extension, and DecompressFile
                 ' reads it back. FileMode.Create overwrites an earlier archive of the same name.
-                CompressFile(reghv_to_inta, TextBox1.Text & "\" & reghv.Name.Remove(0, lastslash + 1) & ".zip")
+                CompressFile(tempFile, TextBox1.Text & "\" & reghv.Name.Remove(0, lastslash + 1) & ".zip")
             Catch ex As Exception
                 failed &= reghv.Name & ": " & ex.Message & vbCrLf
             End Try
@@ -244,7 +244,7 @@ Partial Public Class Main
         Next
         Return failed
     End Function
-    Private Sub backloc_TextChanged() Handles backloc.Click
+    Private Sub backloc_Click() Handles backloc.Click
         If My.Computer.FileSystem.DirectoryExists(backloc.Text) Then FolderBrowserDialog2.SelectedPath = backloc.Text
         Dim Result As DialogResult = FolderBrowserDialog2.ShowDialog()
         If (Result = Windows.Forms.DialogResult.OK) Then
@@ -264,16 +264,16 @@ Partial Public Class Main
         Dim args As String = Environment.SystemDirectory & "\schtasks.exe" & " /create /tn MzRegistryBackup "
         ' The quotes build /tr "\"C:\App\MzRegistryBackup.exe\" -b D:\Bk". Quotes are stripped
         ' from the folder so they cannot end the outer quoted argument early.
-        Dim task As String = "/tr " & Chr(34) & "\" & Chr(34) & Application.StartupPath.ToString & "\MzRegistryBackup.exe\" & Chr(34) & " -b " & backloc.Text.Replace(Chr(34), "") & Chr(34) & " "
+        Dim task As String = "/tr " & Chr(34) & "\" & Chr(34) & Application.StartupPath & "\MzRegistryBackup.exe\" & Chr(34) & " -b " & backloc.Text.Replace(Chr(34), "") & Chr(34) & " "
         ' HH gives 24-hour time, as /st expects.
         Dim starttime As String = "/st " & KryptonDateTimePicker2.Value.ToString("HH:mm:ss") & " "
         ' The date alone, in the short format: a time after it would be an argument of its own.
         Dim startdate As String = "/sd " & KryptonDateTimePicker1.Value.ToShortDateString & " "
         Dim every As String = ""
-        Dim montlydy As String = "/d " & monthlypick.Value & " "
+        Dim monthlyday As String = "/d " & monthlypick.Value & " "
         ' The first three letters of the chosen day become the /d value, so "Monday" becomes
         ' "Mon". A selection of at least three characters is required.
-        Dim weeklyst As String = "/d " & weeklypick.SelectedItem.Remove(3) & " "
+        Dim weeklyday As String = "/d " & weeklypick.SelectedItem.Remove(3) & " "
 
         Dim schedule As String
 
@@ -286,8 +286,8 @@ Partial Public Class Main
         If KryptonRadioButton7.Checked Then schedule = "/sc onstart "
 
         If KryptonRadioButton3.Checked Then Shell(args & task & schedule & starttime & every, AppWinStyle.NormalFocus, True)
-        If KryptonRadioButton4.Checked Then Shell(args & task & schedule & weeklyst & starttime & every, AppWinStyle.NormalFocus, True)
-        If KryptonRadioButton5.Checked Then Shell(args & task & schedule & montlydy & starttime & every, AppWinStyle.NormalFocus, True)
+        If KryptonRadioButton4.Checked Then Shell(args & task & schedule & weeklyday & starttime & every, AppWinStyle.NormalFocus, True)
+        If KryptonRadioButton5.Checked Then Shell(args & task & schedule & monthlyday & starttime & every, AppWinStyle.NormalFocus, True)
         If KryptonRadioButton6.Checked Then Shell(args & task & schedule & startdate & starttime & every, AppWinStyle.NormalFocus, True)
         ' The onstart type takes no start time or day.
         If KryptonRadioButton7.Checked Then Shell(args & task & schedule & every, AppWinStyle.NormalFocus, True)
@@ -315,7 +315,7 @@ Partial Public Class Main
             weeklypick.Enabled = False
         End If
     End Sub
-    Private Sub Montly_Picked() Handles KryptonRadioButton5.CheckedChanged
+    Private Sub Monthly_Picked() Handles KryptonRadioButton5.CheckedChanged
         If KryptonRadioButton5.Checked Then
             KryptonDateTimePicker1.Enabled = False
             KryptonDateTimePicker2.Enabled = True
@@ -339,21 +339,21 @@ Partial Public Class Main
             weeklypick.Enabled = False
         End If
     End Sub
-    Private Sub Get_DATA_info(ByVal rb As String)
-        Dim DATA As String() = File.ReadAllLines(rb)
-        Dim namr As String = DATA(0)
-        Dim daterb As String = DATA(1)
-        Dim addlvi As ListViewItem
-        addlvi = ListView1.Items.Add(namr)
-        addlvi.SubItems.Add(daterb)
-        addlvi.SubItems.Add(My.Computer.FileSystem.GetFileInfo(rb).Directory.FullName.ToString)
-        Dim sizerb As Int32
+    Private Sub Get_DATA_info(ByVal infoFile As String)
+        Dim info As String() = File.ReadAllLines(infoFile)
+        Dim description As String = info(0)
+        Dim created As String = info(1)
+        Dim row As ListViewItem
+        row = ListView1.Items.Add(description)
+        row.SubItems.Add(created)
+        row.SubItems.Add(My.Computer.FileSystem.GetFileInfo(infoFile).Directory.FullName)
+        Dim totalSize As Int32
         ' The size counts every file in the backup's folder, including the info file itself.
-        For Each filine As String In My.Computer.FileSystem.GetFiles(My.Computer.FileSystem.GetFileInfo(rb).Directory.FullName.ToString)
-            sizerb += My.Computer.FileSystem.GetFileInfo(filine).Length
+        For Each backupFile As String In My.Computer.FileSystem.GetFiles(My.Computer.FileSystem.GetFileInfo(infoFile).Directory.FullName)
+            totalSize += My.Computer.FileSystem.GetFileInfo(backupFile).Length
         Next
         ' Int floors the kilobytes, so 3000 bytes shows as 2.
-        addlvi.SubItems.Add(Int(sizerb / 1024))
+        row.SubItems.Add(Int(totalSize / 1024))
     End Sub
     Private Sub Delete_Click() Handles KryptonButton5.Click
         Try
