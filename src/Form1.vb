@@ -9,7 +9,7 @@ Partial Public Class Form1
     Private Const BackupFileExt As String = ".bak"
     Private RegistryHives() As RegistryHive
     Dim NameOfFolder As String
-    Private tiginetai As Boolean = False
+    Private finished As Boolean = False
     Private notallowrestore As Boolean = False
 
 
@@ -170,7 +170,7 @@ Partial Public Class Form1
         Next
     End Sub
 
-    Private Sub main_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Form1_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         'Cleanup temp files 
         CleanTempFiles()
     End Sub
@@ -192,26 +192,25 @@ Partial Public Class Form1
     Private Sub RestorePoints()
         ListView1.Items.Clear()
         For Each folder As String In My.Computer.FileSystem.GetDirectories(My.Computer.FileSystem.CurrentDirectory)
-            For Each buximent As String In My.Computer.FileSystem.GetFiles(folder, _
+            For Each infoFile As String In My.Computer.FileSystem.GetFiles(folder, _
              FileIO.SearchOption.SearchAllSubDirectories, "*.mzb")
-                Dim puss As String = IO.File.ReadAllText(buximent)
+                Dim info As String = IO.File.ReadAllText(infoFile)
                 Dim time As String
                 Dim desc As String
                 ' The split is at the last separator, and 5 is its length. A description that
                 ' itself contains the separator is cut at its last occurrence. A file without the
                 ' separator gives -1, and Remove throws.
-                Dim index As Integer = puss.LastIndexOf("!<!>!")
-                time = puss.Remove(index)
-                desc = puss.Remove(0, index + 5)
-                Dim baxa As System.Windows.Forms.ListViewItem
-                baxa = Me.ListView1.Items.Add(time)
-                baxa.SubItems.Add(desc)
-                Dim buter As IO.FileInfo = My.Computer.FileSystem.GetFileInfo(buximent)
-                Dim Write As String = buter.Directory.FullName
+                Dim index As Integer = info.LastIndexOf("!<!>!")
+                time = info.Remove(index)
+                desc = info.Remove(0, index + 5)
+                Dim row As System.Windows.Forms.ListViewItem
+                row = Me.ListView1.Items.Add(time)
+                row.SubItems.Add(desc)
+                Dim fileInfo As IO.FileInfo = My.Computer.FileSystem.GetFileInfo(infoFile)
                 ' The folder path goes into a third subitem. ListView1 has only two columns, so
                 ' the path is not shown, but restore and delete read it as SubItems(2).
-                baxa.SubItems.Add(Write)
-            Next buximent
+                row.SubItems.Add(fileInfo.Directory.FullName)
+            Next infoFile
         Next folder
     End Sub
 
@@ -260,12 +259,12 @@ Partial Public Class Form1
         If LV.CheckedItems.Count > 0 Then
             If MsgBox("It is recommended to close any open programs, before continuing! Proceed?", MsgBoxStyle.OkCancel, "Gartalin Registry Backup") = MsgBoxResult.Ok Then
                 ' On this thread, which owns the controls StartBuild changes; Build keeps them painting.
-                StartBuild(Me, Nothing)
+                StartBuild()
             End If
         End If
     End Sub
 
-    Private Sub StartBuild(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
+    Private Sub StartBuild()
         If LV.CheckedItems.Count = 0 Then
             MsgBox("Please, check at least one item.", MsgBoxStyle.Information, "Gartalin Registry Backup")
             Return
@@ -300,7 +299,7 @@ Partial Public Class Form1
         Me.KryptonCheckButton12.Enabled = True
         Me.KryptonButton3.Enabled = True
         KryptonLabel1.Text = If(failed = "", "Backup created successfully!", "Backup finished with errors!")
-        tiginetai = True
+        finished = True
         KryptonPanel1.Cursor = Cursors.Default
         Me.Cursor = Cursors.Default
         Label3.Visible = False
@@ -327,12 +326,11 @@ Partial Public Class Form1
             Dim keySize As Long = 0
             Try
                 hive.SaveKey(tempFile, keySize)
-                Dim hlepas As Integer
-                hlepas = hive.Name.LastIndexOf("\")
+                Dim lastSlash As Integer = hive.Name.LastIndexOf("\")
                 ' The archive is named after the last segment of hive.Name, so "A\B\C" gives
                 ' "C.zip". The restore step finds it by matching the end of hive.Name, so both
                 ' sides must keep this naming.
-                Me.CompressFile(tempFile, NameOfFolder & "\" & hive.Name.Remove(0, hlepas + 1) & ".zip")
+                Me.CompressFile(tempFile, NameOfFolder & "\" & hive.Name.Remove(0, lastSlash + 1) & ".zip")
             Catch ex As Exception
                 'Skip current hive  
                 failed &= hive.Name & ": " & ex.Message & vbCrLf
@@ -349,7 +347,7 @@ Partial Public Class Form1
 
 #Region "Restore"
 
-    Private Sub Butok_Click() Handles KryptonButton2.Click
+    Private Sub Restore_Click() Handles KryptonButton2.Click
         If notallowrestore = True Then
             MsgBox("You have just restored a backup! Please, restart your system and then try again", MsgBoxStyle.Information, "Gartalin Registry Backup")
             Return
@@ -374,13 +372,13 @@ Partial Public Class Form1
         For Each lvi As ListViewItem In LV.Items
             Dim hive As RegistryHive = DirectCast(lvi.Tag, RegistryHive)
             Dim tempFile As String = hive.Path & TempFileExt
-            For Each filess As String In My.Computer.FileSystem.GetFiles(ListView1.SelectedItems(0).SubItems(2).Text)
+            For Each archive As String In My.Computer.FileSystem.GetFiles(ListView1.SelectedItems(0).SubItems(2).Text)
                 Try
-                    Dim Veroxa As IO.FileInfo = My.Computer.FileSystem.GetFileInfo(filess)
+                    Dim fileInfo As IO.FileInfo = My.Computer.FileSystem.GetFileInfo(archive)
                     ' Every hive in LV is tried, checked or not, so a restore point brings back
                     ' every hive it holds an archive for.
-                    If hive.Name.EndsWith(Veroxa.Name.Replace(".zip", "")) = True Then
-                        Me.DecompressFile(filess, tempFile)
+                    If hive.Name.EndsWith(fileInfo.Name.Replace(".zip", "")) = True Then
+                        Me.DecompressFile(archive, tempFile)
                     End If
                 Catch ex As Exception
                     failed &= hive.Name & ": " & ex.Message & vbCrLf
@@ -406,7 +404,7 @@ Partial Public Class Form1
             MsgBox(failed, MsgBoxStyle.Critical, "Gartalin Registry Backup")
             KryptonLabel1.Text = "Restore finished with errors!"
         End If
-        tiginetai = True
+        finished = True
         Me.KryptonCheckButton11.Enabled = False
         Me.KryptonButton2.Enabled = True
         Me.KryptonButton3.Enabled = True
@@ -446,7 +444,7 @@ Partial Public Class Form1
         Panel2.Visible = False
         ' Once a backup or restore has finished, switching sections leaves its result message in
         ' the status label.
-        If tiginetai = True Then Return
+        If finished = True Then Return
         KryptonLabel1.Text = "Registry backup, will be compressed to save space!"
     End Sub
 
@@ -456,7 +454,7 @@ Partial Public Class Form1
         Panel2.Visible = True
         Panel1.Visible = False
         RestorePoints()
-        If tiginetai = True Then Return
+        If finished = True Then Return
         KryptonLabel1.Text = "Please select a restore point, for restoring..."
     End Sub
 
@@ -472,7 +470,7 @@ Partial Public Class Form1
 
 #End Region
 
-    Private Sub Timer1_St() Handles Timer1.Tick
+    Private Sub Timer1_Tick() Handles Timer1.Tick
         If Label3.Text = "Working, please wait." Then
             Label3.Text = "Working, please wait.."
         ElseIf Label3.Text = "Working, please wait.." Then
